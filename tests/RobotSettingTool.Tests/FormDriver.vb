@@ -75,6 +75,16 @@ Friend Module FormDriver
                End Sub
     End Function
 
+    ''' <summary>Makes a new test folder under parent, with the given subfolders inside it.</summary>
+    Friend Function NewFolder(parent As String, ParamArray parts As String()) As String
+        Dim folder As String = Path.Combine(parent, "RobotSettingToolTest_" & Guid.NewGuid().ToString("N"))
+        For Each part As String In parts
+            folder = Path.Combine(folder, part)
+        Next
+        Directory.CreateDirectory(folder)
+        Return folder
+    End Function
+
     ''' <summary>The text that the shipped language file holds for key.</summary>
     Friend Function LanguageText(key As String) As String
         Return New Global.RobotSettingTool.Message().GetMessage(key)

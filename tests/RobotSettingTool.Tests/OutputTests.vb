@@ -6,19 +6,13 @@ Imports RobotSettingTool.Tests.FormDriver
 
 Public Class OutputTests
 
-    Private Shared Function NewFolder() As String
-        Dim folder As String = Path.Combine(Path.GetTempPath(), "RobotSettingToolTest_" & Guid.NewGuid().ToString("N"))
-        Directory.CreateDirectory(folder)
-        Return folder
-    End Function
-
     <Theory>
     <InlineData(0, "rdoPick", "cmbCamPosPick", 1, "Adept", "6axis/3d-zyz/positive/2")>
     <InlineData(1, "rdoPick_GripCorr_Place", "cmbCamPosPick_GripCorr_Place", 3, "FANUC", "6axis/3d-zyx/positive/17")>
     <InlineData(4, "rdoPick_Place", "cmbCamPosPick_Place", 2, "DENSO", "4axis/2d/positive/8")>
     Public Sub Output_CopiesMakerProgramAndCameraPositionData(robot As Integer, radio As String, camPosList As String, camPos As Integer,
                                                                maker As String, fhData As String)
-        Dim folder As String = NewFolder()
+        Dim folder As String = NewFolder(Path.GetTempPath())
         Try
             Using form = OpenForm()
                 form.cmbSelectRobot.SelectedIndex = robot
@@ -42,7 +36,7 @@ Public Class OutputTests
 
     <Fact>
     Public Sub Output_ReportsEmptyOrMissingPath_AndMissingSourceData()
-        Dim folder As String = NewFolder()
+        Dim folder As String = NewFolder(Path.GetTempPath())
         Dim source As String = Path.Combine(AppFolder, "data", "RobotProgram", "Adept")
         Try
             Using form = OpenForm()

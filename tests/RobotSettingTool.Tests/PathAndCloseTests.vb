@@ -9,18 +9,9 @@ Public Class PathAndCloseTests
     ' The folder dialog opens on the Documents folder, so the chosen folders are made there.
     Private ReadOnly _documents As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal)
 
-    Private Function MakeFolder(ParamArray parts As String()) As String
-        Dim folder As String = Path.Combine(_documents, "RobotSettingToolTest_" & Guid.NewGuid().ToString("N"))
-        For Each part As String In parts
-            folder = Path.Combine(folder, part)
-        Next
-        Directory.CreateDirectory(folder)
-        Return folder
-    End Function
-
     <Fact>
     Public Sub PathButton_PutsChosenFolderInBox()
-        Dim folder As String = MakeFolder()
+        Dim folder As String = NewFolder(_documents)
         Try
             Using form = OpenForm()
                 ClickAndAnswer(form.btnPath, ChooseFolder(folder))
@@ -33,7 +24,7 @@ Public Class PathAndCloseTests
 
     <Fact>
     Public Sub PathButton_KeepsTooLongFolder_AndOutputReportsIt()
-        Dim folder As String = MakeFolder(New String("a"c, 100), New String("b"c, 100))
+        Dim folder As String = NewFolder(_documents, New String("a"c, 100), New String("b"c, 100))
         Try
             Assert.True(folder.Length > 200)
             Using form = OpenForm()
