@@ -62,9 +62,9 @@ Public Class Message
             msgFile = sr.ReadLine
             If msgFile.Contains("=") Then
                 ' Splits at the first "=" only, so a value may itself contain "="; a repeated key
-                ' makes Add throw.
+                ' takes the value of its last line.
                 Dim msgSplit As String() = Split(msgFile, "=", 2)
-                _msgList.Add(msgSplit(0), msgSplit(1))
+                _msgList(msgSplit(0)) = msgSplit(1)
             End If
         End While
         sr.Close()

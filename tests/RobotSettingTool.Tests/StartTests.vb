@@ -33,7 +33,7 @@ Public Class StartTests
     End Sub
 
     <Fact>
-    Public Sub Message_RefusesMissingFolderOrSecondFile_AndReadsKeysWhole()
+    Public Sub Message_RefusesMissingFolderOrSecondFile_AndReadsKeysWhole_LaterRepeatedKeyWins()
         Dim language As String = Path.Combine(AppFolder, "language")
         Dim aside As String = language & ".aside"
         Directory.Move(language, aside)
@@ -41,7 +41,7 @@ Public Class StartTests
             Assert.Equal(-1, CInt(New Global.RobotSettingTool.Message().FileCheck))
 
             Directory.CreateDirectory(Path.Combine(language, "sub"))
-            File.WriteAllText(Path.Combine(language, "Test.msg"), "msg_finish1=a=b" & vbCrLf, Text.Encoding.Unicode)
+            File.WriteAllText(Path.Combine(language, "Test.msg"), "msg_finish1=old" & vbCrLf & "msg_finish1=a=b" & vbCrLf, Text.Encoding.Unicode)
             File.WriteAllText(Path.Combine(language, "sub", "Second.msg"), "x=y", Text.Encoding.Unicode)
             Assert.Equal(-1, CInt(New Global.RobotSettingTool.Message().FileCheck))
 
