@@ -33,7 +33,7 @@ Public Class Message
         End Get
     End Property
 
-    ReadOnly Property FileCheck() As String
+    ReadOnly Property FileCheck() As Integer
         Get
             Return _fileCheck
         End Get

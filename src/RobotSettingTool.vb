@@ -107,7 +107,7 @@ Partial Public Class RobotSettingTool
         ' Get message when the form is loaded
         Dim langMessage As New Message()
         ' Dispplay UI messages on the form
-        If CDbl(langMessage.FileCheck) = 0 Then
+        If langMessage.FileCheck = 0 Then
             MSG_CHECK = langMessage.GetMessage("msg_check")
             MSG_ERROR = langMessage.GetMessage("msg_error")
             MSG_CLOSE = langMessage.GetMessage("msg_close")

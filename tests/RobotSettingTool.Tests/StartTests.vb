@@ -38,16 +38,16 @@ Public Class StartTests
         Dim aside As String = language & ".aside"
         Directory.Move(language, aside)
         Try
-            Assert.Equal(-1, CInt(New Global.RobotSettingTool.Message().FileCheck))
+            Assert.Equal(-1, New Global.RobotSettingTool.Message().FileCheck)
 
             Directory.CreateDirectory(Path.Combine(language, "sub"))
             File.WriteAllText(Path.Combine(language, "Test.msg"), "msg_finish1=old" & vbCrLf & "msg_finish1=a=b" & vbCrLf, Text.Encoding.Unicode)
             File.WriteAllText(Path.Combine(language, "sub", "Second.msg"), "x=y", Text.Encoding.Unicode)
-            Assert.Equal(-1, CInt(New Global.RobotSettingTool.Message().FileCheck))
+            Assert.Equal(-1, New Global.RobotSettingTool.Message().FileCheck)
 
             File.Delete(Path.Combine(language, "sub", "Second.msg"))
             Dim message As New Global.RobotSettingTool.Message()
-            Assert.Equal(0, CInt(message.FileCheck))
+            Assert.Equal(0, message.FileCheck)
             Assert.Equal("a=b", message.GetMessage("msg_finish1"))
             Assert.Equal("#ERROR", message.GetMessage("msg_finish2"))
         Finally
