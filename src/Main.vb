@@ -40,9 +40,9 @@ Public Class Message
     End Property
 
     Public Sub New()
-        Dim msgFile As String
+        Dim msgLine As String
 
-        _langFolder = My.Application.Info.DirectoryPath.ToString & "\language"
+        _langFolder = My.Application.Info.DirectoryPath & "\language"
         _msgList = New Dictionary(Of String, String)
 
         If Not IO.Directory.Exists(GetLangFolder) Then
@@ -59,11 +59,11 @@ Public Class Message
         End If
         Dim sr As New IO.StreamReader(files(0), System.Text.Encoding.GetEncoding("UTF-16"))
         While sr.Peek() >= 0
-            msgFile = sr.ReadLine
-            If msgFile.Contains("=") Then
+            msgLine = sr.ReadLine
+            If msgLine.Contains("=") Then
                 ' Splits at the first "=" only, so a value may itself contain "="; a repeated key
                 ' takes the value of its last line.
-                Dim msgSplit As String() = Split(msgFile, "=", 2)
+                Dim msgSplit As String() = Split(msgLine, "=", 2)
                 _msgList(msgSplit(0)) = msgSplit(1)
             End If
         End While

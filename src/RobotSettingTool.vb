@@ -537,7 +537,7 @@ Partial Public Class RobotSettingTool
         End If
 
         ' Make program source path in data folder of robot maker
-        source = My.Application.Info.DirectoryPath.ToString + "\" + DATA + "\" + ROBOTPROGRAM + "\" + RobotMaker
+        source = My.Application.Info.DirectoryPath + "\" + DATA + "\" + ROBOTPROGRAM + "\" + RobotMaker
 
         ' If the data folder has no templates for this maker, -1 is returned and nothing is
         ' copied.
@@ -615,7 +615,7 @@ Partial Public Class RobotSettingTool
         ' This turns "6" into "6axis", the folder name under FHdata.
         robotAxis = robotAxis + "axis"
         ' Make FHdata source path in data folder of robot maker and robot axis
-        source = My.Application.Info.DirectoryPath.ToString + "\" + DATA + "\" + FHDATA + "\" + robotAxis + "\" + FH_3d + "\" + sign + "\" + camPos
+        source = My.Application.Info.DirectoryPath + "\" + DATA + "\" + FHDATA + "\" + robotAxis + "\" + FH_3d + "\" + sign + "\" + camPos
 
         ' Any combination without a matching data folder returns -1 here instead of copying.
         If Not Directory.Exists(source) Then
