@@ -225,8 +225,7 @@ Partial Public Class RobotSettingTool
                 If checkRet = 0 Or checkRet = -1 Then
                     txbPath.Text = path
                 Else
-                    path = ""
-                    txbPath.Text = path
+                    txbPath.Text = ""
                 End If
             End If
         End Using
@@ -338,9 +337,7 @@ Partial Public Class RobotSettingTool
         ' CheckedChanged is raised both for the button being checked and for the one being
         ' unchecked. Either way TabStop stays False, like the other controls the designer keeps
         ' out of the tab order.
-        Dim selRadio As RadioButton = CType(sender, RadioButton)
-        Dim radioName As String = selRadio.Name
-        Select Case radioName
+        Select Case CType(sender, RadioButton).Name
             Case "rdoPick"
                 rdoPick.TabStop = False
             Case "rdoGripCorr"
@@ -392,9 +389,7 @@ Partial Public Class RobotSettingTool
     ''' <returns></returns>
     ''' <remarks></remarks>
     Private Function GetRobotNo() As Integer
-        Dim ret As Integer
-        ret = cmbSelectRobot.SelectedIndex
-        Return ret
+        Return cmbSelectRobot.SelectedIndex
     End Function
 
     ''' <summary>
